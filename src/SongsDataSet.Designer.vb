@@ -648,3 +648,75 @@ Public Class SongsDataSet
         End Property
     End Class
 End Class
+
+Namespace SongsDataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true)>  _
+    Partial Public Class songTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private _adapter As Global.Mono.Data.Sqlite.SqliteDataAdapter
+        
+        Private _clearBeforeFill As Boolean
+        
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        Private ReadOnly Property Adapter() As Global.Mono.Data.Sqlite.SqliteDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        Private Sub InitAdapter()
+            Dim connection As Global.Mono.Data.Sqlite.SqliteConnection = New Global.Mono.Data.Sqlite.SqliteConnection(Global.校园广播.My.MySettings.Default.songsConnectionString)
+            Me._adapter = New Global.Mono.Data.Sqlite.SqliteDataAdapter("SELECT 序号, 时间, 歌曲, 播放次数 FROM song", connection)
+            Me._adapter.DeleteCommand = Me.NewCommand("DELETE FROM song WHERE (序号 = ?)", connection)
+            Me._adapter.InsertCommand = Me.NewCommand("INSERT INTO song (序号, 时间, 歌曲, 播放次数) VALUES (?, ?, ?, ?)", connection, "序号", "时间", "歌曲", "播放次数")
+            Me._adapter.UpdateCommand = Me.NewCommand("UPDATE song SET 序号 = ?, 时间 = ?, 歌曲 = ?, 播放次数 = ? WHERE (序号 = ?)", connection, "序号", "时间", "歌曲", "播放次数")
+        End Sub
+        
+        '''<summary>
+        '''Binds one parameter to each of the columns, then one to the original 序号 for the WHERE, if the SQL has one.
+        '''</summary>
+        Private Function NewCommand(ByVal sql As String, ByVal connection As Global.Mono.Data.Sqlite.SqliteConnection, ByVal ParamArray columns() As String) As Global.Mono.Data.Sqlite.SqliteCommand
+            Dim command As Global.Mono.Data.Sqlite.SqliteCommand = New Global.Mono.Data.Sqlite.SqliteCommand(sql, connection)
+            For Each column As String In columns
+                command.Parameters.Add(New Global.Mono.Data.Sqlite.SqliteParameter() With {.SourceColumn = column})
+            Next
+            If sql.Contains("WHERE") Then
+                command.Parameters.Add(New Global.Mono.Data.Sqlite.SqliteParameter() With {.SourceColumn = "序号", .SourceVersion = Global.System.Data.DataRowVersion.Original})
+            End If
+            Return command
+        End Function
+        
+        Public Overridable Function Fill(ByVal dataTable As SongsDataSet.songDataTable) As Integer
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Return Me.Adapter.Fill(dataTable)
+        End Function
+        
+        Public Overridable Function Update(ByVal dataTable As SongsDataSet.songDataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+    End Class
+End Namespace

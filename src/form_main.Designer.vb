@@ -277,6 +277,7 @@ Partial Class Form_main
         Me.SongDataGridView.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SongDataGridView.AllowUserToAddRows = False
         Me.SongDataGridView.AutoGenerateColumns = False
         Me.SongDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.State})
         Me.SongDataGridView.DataSource = Me.SongBindingSource
@@ -325,7 +326,7 @@ Partial Class Form_main
         '
         'TextBoxGq
         '
-        Me.TextBoxGq.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "歌曲", True))
+        Me.TextBoxGq.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "歌曲", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBoxGq.Location = New System.Drawing.Point(230, 30)
         Me.TextBoxGq.Name = "TextBoxGq"
         Me.TextBoxGq.Size = New System.Drawing.Size(205, 21)
@@ -381,7 +382,7 @@ Partial Class Form_main
         '
         'TextBoxShijian
         '
-        Me.TextBoxShijian.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "时间", True))
+        Me.TextBoxShijian.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "时间", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBoxShijian.Location = New System.Drawing.Point(385, 3)
         Me.TextBoxShijian.Name = "TextBoxShijian"
         Me.TextBoxShijian.Size = New System.Drawing.Size(100, 21)
@@ -390,7 +391,7 @@ Partial Class Form_main
         '
         'TextBox_Id
         '
-        Me.TextBox_Id.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "序号", True))
+        Me.TextBox_Id.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "序号", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox_Id.Location = New System.Drawing.Point(12, 51)
         Me.TextBox_Id.Name = "TextBox_Id"
         Me.TextBox_Id.Size = New System.Drawing.Size(56, 21)

@@ -30,6 +30,9 @@ Public Class Form_main
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.SongTableAdapter.Fill(Me.SongsDataSet.song)
+        ' Under Mono a binding works only once its control has a handle, and the hidden 时间 box gets none by
+        ' itself.
+        Dim hiddenBoxHandle As IntPtr = TextBoxShijian.Handle
         Lock()
         Me.Show()
         ToolStripStatusLabel1.Text = "Waitting....."
