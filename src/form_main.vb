@@ -155,6 +155,15 @@ Public Class Form_main
 #Region "工具栏按钮"
 
 
+    Private Sub SongBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles SongBindingSource.ListChanged
+        ' Mono's BindingSource stays on the old row after 新添, and its grid shows a saved new row twice until the
+        ' list is read again: the new row becomes the current one and the grid is read again, as on Windows.
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then
+            SongBindingSource.Position = e.NewIndex
+            BeginInvoke(Sub() SongBindingSource.ResetBindings(False))
+        End If
+    End Sub
+
     Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
         Unlock()
         ' With the timer off, nothing is played while a row is being edited.

@@ -103,6 +103,7 @@ Public Class FormMainTests
     <Fact>
     Public Sub AddedRowIsWrittenToSongsMdbAsHourColonMinute()
         Dim file As String = Song("bell.mp3", 10)
+        Seed("9:0|a.mp3")
         Start()
         form.BindingNavigatorAddNewItem.PerformClick()
         Assert.True(form.TextBoxGq.Enabled)
@@ -113,7 +114,9 @@ Public Class FormMainTests
         form.ButtonSelectSong.PerformClick()
         Assert.Equal(file, form.TextBoxGq.Text)
         form.SongBindingNavigatorSaveItem.PerformClick()
-        Assert.Equal({"8:5|" & file}, FileRows())
+        Assert.Equal({"9:0|a.mp3", "8:5|" & file}, FileRows())
+        Application.DoEvents()
+        Assert.Equal(2, form.SongDataGridView.RowCount)
         Assert.False(form.TextBoxGq.Enabled)
         Assert.True(form.Timer1.Enabled)
     End Sub
