@@ -391,7 +391,7 @@ Partial Class Form_main
         '
         'TextBox_Id
         '
-        Me.TextBox_Id.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "序号", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.TextBox_Id.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SongBindingSource, "序号", True))
         Me.TextBox_Id.Location = New System.Drawing.Point(12, 51)
         Me.TextBox_Id.Name = "TextBox_Id"
         Me.TextBox_Id.Size = New System.Drawing.Size(56, 21)
