@@ -66,14 +66,13 @@ Public Class FormMainTests
         Return file
     End Function
 
-    Private Function Start() As Form_main
+    Private Sub Start()
         form = New Form_main()
         form.Show()
         Application.DoEvents()
-        Return form
-    End Function
+    End Sub
 
-    ' Runs one minute's tick of Timer1 on a weekday, as the timer would.
+    ' Runs one minute's tick of Timer1 as the timer would, with the weekend boxes unticked so that any day plays.
     Private Sub Tick()
         form.CheckBox_zhou6.Checked = False
         form.CheckBox_zhou7.Checked = False
