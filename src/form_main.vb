@@ -78,12 +78,17 @@ Public Class Form_main
     ''' </summary>
     Private Sub ButtonSelectsong_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSelectSong.Click
         Me.OpenFileDialog1.Filter = "Mp3文件|*.mp3|所有文件|*.*"
-        Me.OpenFileDialog1.ShowDialog()
-        Me.TextBoxGq.Text = Me.OpenFileDialog1.FileName()
+        If Me.OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.TextBoxGq.Text = Me.OpenFileDialog1.FileName()
+        End If
     End Sub
 #End Region
 
 #Region "计时器"
+    ' The minute (H:M) in which the tick last played a row, so that a row plays once in its minute.
+    Private playedKey As String
+    ' The hour in which the tick last started the shutdown, so that it starts and asks once in that hour.
+    Private shutdownHour As Date
     ''' <summary>
     ''' 计时器到时间时触发的事件
     ''' </summary>
@@ -117,7 +122,8 @@ Public Class Form_main
         Debug.Print(CheckBox_ShutDown.Checked & Now.Hour & "----" & Me.ComboBox_shutdownTime.Text)
         ' This check comes after the weekend returns, so on a skipped Saturday or Sunday no
         ' shutdown is started.
-        If CheckBox_ShutDown.Checked And Now.Hour = ComboBox_shutdownTime.Text Then
+        If CheckBox_ShutDown.Checked AndAlso IsNumeric(ComboBox_shutdownTime.Text) AndAlso Now.Hour = ComboBox_shutdownTime.Text AndAlso shutdownHour <> Today.AddHours(Now.Hour) Then
+            shutdownHour = Today.AddHours(Now.Hour)
             Shell("cmd /c shutdown -s -f -t 450", , 0)
             Dim downTime As String
             downTime = MsgBox("系统将在5分钟内关闭，要取消关机请按【取消】按钮", MsgBoxStyle.OkCancel)
@@ -129,15 +135,16 @@ Public Class Form_main
 
         '遍历所有songid
         For i = 0 To Me.SongsDataSet.Tables("song").Rows.Count - 1
-            ' An error while reading one row does not stop the scan of the others.
+            ' An error while reading one row does not stop the scan of the others; an empty 时间 or 歌曲 reads as "".
             On Error Resume Next
-            SongID = Me.SongsDataSet.Tables("song").Rows(i).Item(1)
-            songUrl = Me.SongsDataSet.Tables("song").Rows(i).Item(2)
+            SongID = Me.SongsDataSet.Tables("song").Rows(i).Item(1) & ""
+            songUrl = Me.SongsDataSet.Tables("song").Rows(i).Item(2) & ""
             Debug.Print(SongID & "NowTime" & keystr & "_" & playState)
             StatusStrip1.Items(0).Text = songUrl
             '如果时间与ID相同，则将链接设置为MEDIAPLAYER的URL，同时将当前状态状态栏文字赋予播放盒的文本
             '必须增加判断当前处于停止状态时才执行搜寻
-            If SongID = keystr And Not (playState = WMPPlayState_Playing) Then
+            If SongID = keystr And Not (playState = WMPPlayState_Playing) And keystr <> playedKey Then
+                playedKey = keystr
                 MediaPlayer1.URL = songUrl
                 ToolStripStatusLabel1.Text = SongID & "已经播放：" & songUrl
                 ' The mark is set in the in-memory table only; nothing here writes it back to the

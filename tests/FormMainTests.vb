@@ -126,6 +126,9 @@ Public Class FormMainTests
         Start()
         form.BindingNavigatorMoveNextItem.PerformClick()
         form.ToolStrip_Edit.PerformClick()
+        WillPress(True)
+        form.ButtonSelectSong.PerformClick()
+        Assert.Equal("b.mp3", form.TextBoxGq.Text)
         form.ComboBoxShi.Text = "10"
         form.TextBoxFen.Text = "30"
         form.TextBoxGq.Text = "c.mp3"
@@ -162,11 +165,16 @@ Public Class FormMainTests
         Dim key As String = NowKey()
         Seed("0:0|" & second, key & "|" & first, key & "|" & second)
         Start()
+        form.ComboBox_shutdownTime.Text = ""
         Tick()
         Assert.Equal(first, form.MediaPlayer1.URL)
         Assert.Equal(key & "已经播放：" & first, form.ToolStripStatusLabel1.Text)
         Assert.Equal("已播放", form.SongDataGridView.Rows(1).Cells(3).Value)
         Assert.Equal(DBNull.Value, form.SongDataGridView.Rows(2).Cells(3).Value)
+        ' A tick later in the same minute, once the song has ended, doesn't play it again.
+        form.MediaPlayer1.URL = ""
+        Tick()
+        Assert.Equal("", form.MediaPlayer1.URL)
     End Sub
 
     <Fact>
@@ -195,6 +203,8 @@ Public Class FormMainTests
             form.CheckBox_ShutDown.Checked = True
             form.ComboBox_shutdownTime.Text = CStr(Now.Hour)
             WillPress(cancel)
+            WillPress(cancel)
+            Tick()
             Tick()
             ' The stand-in runs apart from the program: wait for its lines, then for any line too many.
             For wait As Integer = 1 To 100
