@@ -206,7 +206,7 @@ Public Class Form_main
     ''' 导入MDB数据库
     ''' </summary>
     Private Sub ToolStrip_In_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip_In.Click
-        Me.OpenFileDialog1.Filter = "*.pelteren|*.gbb|所有文件|*.*"
+        Me.OpenFileDialog1.Filter = "*.gbb|*.gbb|所有文件|*.*"
         If Me.OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             My.Computer.FileSystem.CopyFile(Me.OpenFileDialog1.FileName, Application.StartupPath & "\songs.mdb", True)
         End If
