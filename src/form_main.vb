@@ -125,9 +125,7 @@ Public Class Form_main
         If CheckBox_ShutDown.Checked AndAlso IsNumeric(ComboBox_shutdownTime.Text) AndAlso Now.Hour = ComboBox_shutdownTime.Text AndAlso shutdownHour <> Today.AddHours(Now.Hour) Then
             shutdownHour = Today.AddHours(Now.Hour)
             Shell("cmd /c shutdown -s -f -t 450", , False)
-            Dim downTime As String
-            downTime = MsgBox("系统将在5分钟内关闭，要取消关机请按【取消】按钮", MsgBoxStyle.OkCancel)
-            If downTime = vbCancel Then
+            If MsgBox("系统将在5分钟内关闭，要取消关机请按【取消】按钮", MsgBoxStyle.OkCancel) = vbCancel Then
                 ' Aborts the timed shutdown started just above.
                 Shell("cmd /c shutdown -a", , False)
             End If
