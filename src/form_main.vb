@@ -98,7 +98,7 @@ Public Class Form_main
         Dim i As Integer
         '当前时间的文本
         Dim keystr As String = Now.Hour & ":" & Now.Minute
-        Dim SongID As String 'ID号
+        Dim songTime As String '歌曲时间
         Dim songUrl As String '歌曲链接
         Dim playState As Integer '播放索引
         playState = MediaPlayer1.playState
@@ -131,20 +131,20 @@ Public Class Form_main
             End If
         End If
 
-        '遍历所有songid
+        '遍历所有歌曲
         For i = 0 To Me.SongsDataSet.Tables("song").Rows.Count - 1
             ' An error while reading one row does not stop the scan of the others; an empty 时间 or 歌曲 reads as "".
             On Error Resume Next
-            SongID = Me.SongsDataSet.Tables("song").Rows(i).Item(1) & ""
+            songTime = Me.SongsDataSet.Tables("song").Rows(i).Item(1) & ""
             songUrl = Me.SongsDataSet.Tables("song").Rows(i).Item(2) & ""
-            Debug.Print(SongID & "NowTime" & keystr & "_" & playState)
+            Debug.Print(songTime & "NowTime" & keystr & "_" & playState)
             StatusStrip1.Items(0).Text = songUrl
-            '如果时间与ID相同，则将链接设置为MEDIAPLAYER的URL，同时将当前状态状态栏文字赋予播放盒的文本
+            '如果歌曲时间与当前时间相同，则将链接设置为MEDIAPLAYER的URL，同时将当前状态状态栏文字赋予播放盒的文本
             '必须增加判断当前处于停止状态时才执行搜寻
-            If SongID = keystr And Not (playState = WMPPlayState_Playing) And keystr <> playedKey Then
+            If songTime = keystr And Not (playState = WMPPlayState_Playing) And keystr <> playedKey Then
                 playedKey = keystr
                 MediaPlayer1.URL = songUrl
-                ToolStripStatusLabel1.Text = SongID & "已经播放：" & songUrl
+                ToolStripStatusLabel1.Text = songTime & "已经播放：" & songUrl
                 ' The mark is set in the in-memory table only; nothing here writes it back to the
                 ' database.
                 SongsDataSet.Tables("song").Rows(i).Item(3) = "已播放"
