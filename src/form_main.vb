@@ -267,8 +267,7 @@ Public Class Form_main
 
 #Region "自动关机"
     Private Sub CheckBox_ShutDown_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_ShutDown.CheckedChanged
-        ' Checked (1) is stored as True and Unchecked (0) as False.
-        My.Settings.My_Auto_shutdown = CheckBox_ShutDown.CheckState
+        My.Settings.My_Auto_shutdown = CheckBox_ShutDown.Checked
         My.Settings.Save()
 
     End Sub
